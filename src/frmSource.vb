@@ -33,8 +33,8 @@ Public Class frmSource
         cboChoixSource.DisplayMember = "NomSource"
         cboChoixSource.Sorted = True
         ' Sorting makes index 0 the alphabetically first name. With no links the list is empty and
-        ' this line throws.
-        cboChoixSource.SelectedIndex = 0
+        ' nothing is selected.
+        If cboChoixSource.Items.Count > 0 Then cboChoixSource.SelectedIndex = 0
 
     End Sub
 
