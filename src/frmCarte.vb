@@ -25,6 +25,7 @@ Public Class frmCarte
     Private Sub btnSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSource.Click
         Dim frm As New frmSource()
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub btnCarte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCarte.Click

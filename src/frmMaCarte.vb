@@ -15,6 +15,7 @@ Public Class frmMaCarte
         Dim frm As New frmChemin()
         ' This is modal, so the route is chosen before the edge handler below reads objCheminSel.
         frm.ShowDialog()
+        frm.Dispose()
 
         Dim hdlNode As New GleeVertexNodeEventHandler(Of String)(AddressOf populator_NodeAdded)
         Dim hdlEdge As New GleeEdgeEventHandler(Of String, Edge(Of String))(AddressOf populator_EdgeAdded)
