@@ -35,30 +35,22 @@ Public Class frmMaCarte
     Private Sub populator_NodeAdded(ByVal sender As Object, ByVal e As GleeVertexEventArgs(Of String))
 
         'affect Style and colors
-        Dim mystyle As New Microsoft.Glee.Drawing.Style()
-        mystyle = Microsoft.Glee.Drawing.Style.Filled
-
-
         Dim gNode As Microsoft.Glee.Drawing.Node = e.Node
-        Dim vertexString As String = e.Vertex
         gNode.Attr.Color = Microsoft.Glee.Drawing.Color.Black
         gNode.Attr.Fillcolor = Microsoft.Glee.Drawing.Color.GreenYellow
         gNode.Attr.LineWidth = 1
         gNode.Attr.Shape = Microsoft.Glee.Drawing.Shape.Ellipse
-        gNode.Attr.AddStyle(mystyle)
+        gNode.Attr.AddStyle(Microsoft.Glee.Drawing.Style.Filled)
         gNode.Attr.Fontcolor = Microsoft.Glee.Drawing.Color.Black
         gNode.Attr.FontName = "Times New Roman"
         gNode.Attr.Fontsize = 8
 
-        gNode.Attr.Label = vertexString
+        gNode.Attr.Label = e.Vertex
 
     End Sub
 
     Private Sub populator_EdgeAdded(ByVal sender As Object, ByVal e As GleeEdgeEventArgs(Of String, Edge(Of String)))
         ' style laisse bas
-        Dim mystyle As New Microsoft.Glee.Drawing.Style()
-        mystyle = Microsoft.Glee.Drawing.Style.Dashed
-
         Dim gEdge As Microsoft.Glee.Drawing.Edge = e.GEdge
 
 
@@ -68,10 +60,8 @@ Public Class frmMaCarte
 
 
 
-        gEdge.Attr.AddStyle(mystyle)
-
-        mystyle = Microsoft.Glee.Drawing.Style.BoldStyle
-        gEdge.Attr.AddStyle(mystyle)
+        gEdge.Attr.AddStyle(Microsoft.Glee.Drawing.Style.Dashed)
+        gEdge.Attr.AddStyle(Microsoft.Glee.Drawing.Style.BoldStyle)
 
         gEdge.Attr.FontName = "Verdana"
         gEdge.Attr.Fontsize = 8
