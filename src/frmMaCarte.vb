@@ -74,7 +74,7 @@ Public Class frmMaCarte
             gEdge.Attr.Label = dblDistance.ToString
         End If
 
-        If frmCarte.objCheminSel Is Nothing = False Then
+        If frmCarte.objCheminSel IsNot Nothing Then
             For Each lienmodif As Object In frmCarte.listeLienChemin
                 If lienmodif.ID = frmCarte.objCheminSel.ID Then
                     ' Direction matters: a route link stored from Destination to Source does not
