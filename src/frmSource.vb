@@ -3,7 +3,7 @@ Public Class frmSource
 
     Private Sub frmSource_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim flag As Boolean = True
+        Dim blnNouveau As Boolean = True
         Dim varCmt As Integer = 0
 
         Me.AcceptButton = btnOK
@@ -14,15 +14,15 @@ Public Class frmSource
         ' Each place name is kept once. Under Option Compare Text, names differing only in case
         ' count as one, and the first seen is kept.
         For Each lienTemp As Object In frmCarte.listeLiens
-            flag = True
+            blnNouveau = True
             If varCmt > 0 Then
                 For Each nom As Object In cboChoixSource.Items
                     If nom = lienTemp.sommetNom Then
-                        flag = False
+                        blnNouveau = False
                     End If
                 Next
             End If
-            If flag = True Then
+            If blnNouveau = True Then
                 cboChoixSource.Items.Add(lienTemp.sommetNom)
 
 
